@@ -41,6 +41,10 @@ Public Class Form1
         End Set
     End Property
 
+    Private Function InvalidDrive() As Exception
+        Return New DirectoryNotFoundException("Invalid drive")
+    End Function
+
     Public Sub New()
         InitializeComponent()
 
@@ -376,6 +380,10 @@ Public Class Form1
         End Using
         Return bmp
     End Function
+
+    Private Class Imaging
+        Friend Shared g As Drawing.Graphics
+    End Class
 
 
   
