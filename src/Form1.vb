@@ -385,6 +385,14 @@ Public Class Form1
         Friend Shared g As Drawing.Graphics
     End Class
 
+    Private Sub ShowMsg(ByVal title As String, ByVal message As String)
+        Label2.Text = title
+        Label3.Text = message
+        PictureBox1.Image = getImaging()
+        Panel2.BringToFront()
+        Animator1.Show(Panel2, True, Nothing)
+    End Sub
+
 
   
     ''' <summary>
