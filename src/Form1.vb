@@ -400,19 +400,19 @@ Public Class Form1
     ''' touch controls directly.
     ''' </summary>
     Private Sub FileSystemWatcher1_Changed(ByVal sender As Object, ByVal e As System.IO.FileSystemEventArgs) Handles FileSystemWatcher1.Changed
-        If e.FullPath Is curDir Then
+        If Path.GetDirectoryName(e.FullPath) = curDir Then
             LoadDir()
         End If
     End Sub
 
     Private Sub FileSystemWatcher1_Created(ByVal sender As Object, ByVal e As System.IO.FileSystemEventArgs) Handles FileSystemWatcher1.Created
-        If e.FullPath Is curDir Then
+        If Path.GetDirectoryName(e.FullPath) = curDir Then
             LoadDir()
         End If
     End Sub
 
     Private Sub FileSystemWatcher1_Deleted(ByVal sender As Object, ByVal e As System.IO.FileSystemEventArgs) Handles FileSystemWatcher1.Deleted
-        If e.FullPath Is curDir Then
+        If Path.GetDirectoryName(e.FullPath) = curDir Then
             LoadDir()
         End If
     End Sub
@@ -425,7 +425,7 @@ Public Class Form1
 
     Private Sub FileSystemWatcher1_Renamed(ByVal sender As Object, ByVal e As System.IO.RenamedEventArgs) Handles FileSystemWatcher1.Renamed
 
-        If e.FullPath Is curDir Then
+        If Path.GetDirectoryName(e.FullPath) = curDir Then
             LoadDir()
         End If
     End Sub
