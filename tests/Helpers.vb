@@ -77,8 +77,8 @@ Module Helpers
         Return list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text.TrimStart("/"c, "\"c)).ToArray()
     End Function
 
-    Sub Raise(ByVal control As Control, ByVal method As String)
-        control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+    Sub Raise(ByVal control As Control, ByVal method As String, Optional ByVal e As EventArgs = Nothing)
+        control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {If(e, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
         Pump(50)
     End Sub
 
@@ -186,13 +186,14 @@ Module Helpers
     End Function
 
     ''' <summary>
-    ''' Runs ChildMain in a child process with these arguments; returns its exit code and output.
+    ''' Runs ChildMain in a child process with these arguments, for a minute at most; returns its
+    ''' exit code and output.
     ''' </summary>
     Function Child(ByVal ParamArray args() As String) As Tuple(Of Integer, String)
         Dim psi As New ProcessStartInfo("mono", """" & New Uri(Assembly.GetExecutingAssembly().CodeBase).LocalPath & """ " & String.Join(" ", args)) With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using p As Process = Process.Start(psi)
+            If Not p.WaitForExit(60000) Then p.Kill()
             Dim output As String = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
             Return Tuple.Create(p.ExitCode, output)
         End Using
     End Function
@@ -200,7 +201,7 @@ End Module
 
 ''' <summary>
 ''' The child process for the paths that end the program: "decline" declines the terms at start;
-''' "update PROXY" starts with Expired set and its requests through PROXY, then checks for updates.
+''' "update PROXY" checks for updates with Expired set and the requests going through PROXY.
 ''' </summary>
 Module ChildMain
     Sub Main(ByVal args() As String)
@@ -210,7 +211,8 @@ Module ChildMain
         Else
             WebRequest.DefaultWebProxy = New WebProxy(args(1))
             Settings().Expired = "true"
-            Boxes(Sub() Start().Button8.PerformClick())
+            Dim f As New Form1()
+            Boxes(Sub() Raise(f.Button8, "OnClick", EventArgs.Empty))
         End If
         Console.WriteLine("not ended")
     End Sub

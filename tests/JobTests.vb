@@ -9,6 +9,8 @@ Public Class JobTests
 
     <Fact>
     Sub Job01_TermsGate_AgreeingStoresYesAndStarts()
+        Settings().User_accepts_terms = ""
+        Settings().Save()
         WhenShown(Of Form2)(Sub(t) t.AgreeButton.PerformClick())
         Using f As Form1 = Start(accepted:=False)
             Settings().Reload()
