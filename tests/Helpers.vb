@@ -19,6 +19,7 @@ Module Helpers
         Directory.CreateDirectory(dir)
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(dir, "settings"))
         Environment.CurrentDirectory = dir
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Directory.Delete(dir, True)
         Return dir
     End Function
 

@@ -184,7 +184,6 @@ Public Class JobTests
             Assert.Equal({"False", "True", "About CD.DVD Viewer", "CD.DVD Viewer", "Version 3.2.2.0", "Copyright © 2026 CD.DVD Viewer developers", "CD.DVD Viewer developers",
                           "Shows the drives of this computer and the folders and files on them, from CD and DVD discs to memory cards and hard disks.", "True"}, seen)
             Assert.Contains("browser http://blog.example/apps/cd-dvd-viewer.php", out)
-            CD.DVD_Viewer.My.MyProject.Forms.AboutBox1.Dispose()
             WhenShown(Of AboutBox1)(Sub(a)
                                         WhenShown(Of Form2)(Sub(t)
                                                                 terms = True
