@@ -37,7 +37,9 @@ Module Helpers
     Function NewDrive(ByVal letter As String) As String
         Directory.CreateDirectory(Path.Combine(Root, letter, "sub"))
         Directory.CreateDirectory(Path.Combine(Root, letter, ".hid"))
-        File.WriteAllBytes(Path.Combine(Root, letter, "a.txt"), New Byte(1499999) {})
+        Using a As New FileStream(Path.Combine(Root, letter, "a.txt"), FileMode.Create)
+            a.SetLength(1500000)
+        End Using
         Return "./" & letter
     End Function
 
