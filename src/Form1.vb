@@ -271,6 +271,7 @@ Public Class Form1
                 curDir = curDir & "\" & ast.Text
                 FileSystemWatcher1.Path = curDir
                 FileSystemWatcher1.BeginInit()
+                FileSystemWatcher1.EndInit()
                 LoadDir()
 
             Else
@@ -332,6 +333,7 @@ Public Class Form1
                     Animator1.DefaultAnimation = Animation.VertSlide
                     Animator1.Hide(ListView1, False, Nothing)
                 End If
+                FileSystemWatcher1.Path = curDir
                 setstatus("You are at: " & curDir)
             Catch ex As IOException
                 Animator1.DefaultAnimation = Animation.VertSlide

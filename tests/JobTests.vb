@@ -244,6 +244,12 @@ Public Class JobTests
             OpenDrive(f, NewDrive("m"))
             File.WriteAllText(Path.Combine(Root, "m", "new.txt"), "n")
             Assert.True(PumpUntil(Function() Names(f.ListView2).Contains("new.txt")))
+            For Each button As Button In {f.Button1, f.Button3}
+                Pick(f, "sub", doubleClick:=True)
+                button.PerformClick()
+                File.WriteAllText(Path.Combine(Root, "m", button.Name), "n")
+                Assert.True(PumpUntil(Function() Names(f.ListView2).Contains(button.Name)), button.Text)
+            Next
             f.FileSystemWatcher1.EnableRaisingEvents = False
             File.WriteAllText(Path.Combine(Root, "m", "quiet.txt"), "q")
             f.FileSystemWatcher1.GetType().GetMethod("OnError", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.FileSystemWatcher1, {New ErrorEventArgs(New IOException())})
