@@ -441,7 +441,7 @@ Public Class Form1
         aPoint.Y = aPoint.Y + Button2.Height
         ContextMenuStrip1.Update()
         ContextMenuStrip1.DefaultDropDownDirection = ToolStripDropDownDirection.AboveRight
-        ContextMenuStrip1.Show(Button2, aPoint)
+        ContextMenuStrip1.Show(Button2.Parent, aPoint)
 
     End Sub
 

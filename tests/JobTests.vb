@@ -204,7 +204,7 @@ Public Class JobTests
             Dim b As Button = f.Button2
             Assert.True(f.ContextMenuStrip1.Visible)
             Assert.Equal(3, f.ContextMenuStrip1.Items.Count)
-            Assert.Equal(b.PointToScreen(New Drawing.Point(b.Left - b.Width, b.Top + b.Height)).X, f.ContextMenuStrip1.Left)
+            Assert.Equal(b.PointToScreen(New Drawing.Point(-b.Width, 0)).X, f.ContextMenuStrip1.Left)
             f.ContextMenuStrip1.Close()
         End Using
     End Sub
