@@ -52,6 +52,7 @@ Public NotInheritable Class AboutBox1
         Animator1.WaitAllAnimations()
         ' Button1 also carries Cancel, so this form closes only after Form2 is dismissed.
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
 

@@ -199,7 +199,7 @@ Public Class Form1
                 Case Else
                     ShowMsg("CD.DVD Viewer", ex.Message)
             End Select
-            CreateGraphics()
+            CreateGraphics().Dispose()
         End Try
 
 
