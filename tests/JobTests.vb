@@ -216,7 +216,7 @@ Public Class JobTests
             Assert.Empty(Boxes(Sub() f.Button8.PerformClick()))
             Assert.Equal("false", Settings().Expired)
             Dim proxy As IWebProxy = WebRequest.DefaultWebProxy
-            WebRequest.DefaultWebProxy = New WebProxy(Vendor("9.9.9.9"))
+            WebRequest.DefaultWebProxy = New WebProxy(Vendor("3.3.0.0"))
             Try
                 Assert.Equal({"New update of CD.DVD viewer is available"}, Boxes(Sub() f.Button8.PerformClick()))
                 Settings().Reload()
@@ -230,7 +230,7 @@ Public Class JobTests
 
     <Fact>
     Sub Job12_CheckForUpdates_TrueOrNoReplyWhileExpiredEndsTheProgram()
-        For Each proxy As String In {Vendor("9.9.9.9"), "http://127.0.0.1:" & FreePort()}
+        For Each proxy As String In {Vendor("3.3.0.0"), "http://127.0.0.1:" & FreePort()}
             Dim result As Tuple(Of Integer, String) = Child("update", proxy)
             Assert.Equal(0, result.Item1)
             Assert.Contains("message box: New update of CD.DVD viewer is available, get it now for free", result.Item2)
