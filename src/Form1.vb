@@ -376,16 +376,11 @@ Public Class Form1
    
     Private Function getImaging()
         Dim bmp As New Bitmap(Width, Height)
-        Imaging.g = Nothing
         Using g As Drawing.Graphics = Drawing.Graphics.FromImage(bmp)
             g.CopyFromScreen(PointToScreen(New Drawing.Point(0, 0)), New Drawing.Point(0, 0), New Drawing.Size(Panel2.Width, Panel2.Height))
         End Using
         Return bmp
     End Function
-
-    Private Class Imaging
-        Friend Shared g As Drawing.Graphics
-    End Class
 
     Private Sub ShowMsg(ByVal title As String, ByVal message As String)
         Label2.Text = title
