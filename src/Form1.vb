@@ -149,7 +149,6 @@ Public Class Form1
 
     Private Sub ListView1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseClick
         If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
-        Dim MsgInt As Integer = 0
         Dim ast As ListViewItem = ListView1.SelectedItems(0)
         curDir = ast.Text
         Try
@@ -293,8 +292,6 @@ Public Class Form1
         If curDir Is Nothing Then
             Exit Sub
         Else
-            Dim MsgInt As Integer = 0
-
             Try
                 ' Probes the folder before the list is cleared, so an IOException (for example a
                 ' drive that is not ready) leaves the current listing in place.
@@ -506,7 +503,6 @@ Public Class Form1
                 Height = 626
             End If
 
-            Dim ani_ad As New Animation
             With WebBrowser1
                 .Navigate("http://stage.vendor.example/ad/manage.php?name=" & "CD.DVD.Viewer" & "&" & "version=" & Application.ProductVersion)
             End With
@@ -527,11 +523,7 @@ Public Class Form1
         If e.Url.ToString = "about:blank" Then
             Exit Sub
         End If
-        Dim loc As String
         Dim size As Integer
-        loc = "ad_type"
-        Dim tr(1) As String
-        tr(0) = loc
        
         If WebBrowser1.DocumentText.Contains("96") Then
             size = 96
@@ -559,7 +551,7 @@ Public Class Form1
     Private Function CheckNetwok() As Boolean
         Try
             Dim wc As New System.Net.WebClient
-            Dim htmlCode As String = wc.DownloadString("http://stage.vendor.example/ad/checkinternet.php?app=CD.DVD%20Viewer&version=" & "3.2.2.0" & "&" & "ajax=true")
+            wc.DownloadString("http://stage.vendor.example/ad/checkinternet.php?app=CD.DVD%20Viewer&version=" & "3.2.2.0" & "&" & "ajax=true")
         Catch ex As Exception
             Return False
             'If no internet then you will get exception
