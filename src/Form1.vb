@@ -1,7 +1,6 @@
 Imports System.Runtime.InteropServices
 Imports System.ComponentModel
 Imports System.IO
-Imports System.Globalization
 Imports AnimatorNS
 Public Class Form1
 
@@ -51,21 +50,15 @@ Public Class Form1
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Dim mon As Globalization.Calendar
-            Dim dtFormat As Globalization.DateTimeFormatInfo
-            Dim dtValue As DateTime
             Dim agents(1) As String
             agents(0) = "Mozilla/5.0 (Linux; Android 4.4.4; Nexus 5 Build/KTU84P) AppleWebKit/537.36 (KHTML, like Gecko) Chrome/38.0.2125.114 Mobile Safari/537.36"
             agents(1) = "Mozilla/5.0 (iPhone; CPU iPhone OS 8_0 like Mac OS X) AppleWebKit/600.1.3 (KHTML, like Gecko) Version/8.0 Mobile/12A4345d Safari/600.1.4"
-            dtValue = DateTime.Now()
-            dtFormat = DateTimeFormatInfo.CurrentInfo
-            mon = dtFormat.Calendar
             Animator1.License = "YOUR_ANIMATOR_LICENSE_KEY"
 
             ' Minute parity picks the agent string: an even minute gives index 0, an odd one index
             ' 1.
-            Dim loop1 As Byte = (mon.GetMinute(dtValue) Mod 2)
-            UrlMkSetSessionOption(URLMON_OPTION_USERAGENT, agents(loop1), agents(loop1).Length, 0)
+            Dim agentIndex As Integer = DateTime.Now.Minute Mod 2
+            UrlMkSetSessionOption(URLMON_OPTION_USERAGENT, agents(agentIndex), agents(agentIndex).Length, 0)
 
             If My.Settings.User_accepts_terms <> "Yes" Then
                 Form2.ShowDialog()
