@@ -142,18 +142,18 @@ Public Class Form1
 
     Private Sub ListView1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseClick
         If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
-        Dim ast As ListViewItem = ListView1.SelectedItems(0)
-        curDir = ast.Text
+        Dim selected As ListViewItem = ListView1.SelectedItems(0)
+        curDir = selected.Text
         Try
-            Directory.GetDirectories(ast.Text)
+            Directory.GetDirectories(selected.Text)
             ListView2.Items.Clear()
-            Drive1.Text = ast.Text
+            Drive1.Text = selected.Text
             setstatus("Loading location: " & curDir)
-            For Each strfile As String In Directory.GetDirectories(ast.Text)
+            For Each strfile As String In Directory.GetDirectories(selected.Text)
                 Dim di As New DirectoryInfo(strfile)
                 Dim fileAttr As String = di.Attributes.ToString()
                 If Not fileAttr.Contains("Hidden") Then
-                    Dim item As ListViewItem = ListView2.Items.Add(strfile.Replace(ast.Text, ""), "folder.jpg")
+                    Dim item As ListViewItem = ListView2.Items.Add(strfile.Replace(selected.Text, ""), "folder.jpg")
                     item.Tag = strfile
                     item.SubItems.Add("Folder")
                     item.SubItems.Add(0)
@@ -161,14 +161,13 @@ Public Class Form1
                     item = Nothing
                 End If
             Next
-            For Each strfile As String In Directory.GetFiles(ast.Text)
-                Dim asx As String = getExtn(strfile)
-                Dim a As String = asx
-                asx = IIf(getimg(asx) <> "", getimg(asx), "_blank.png")
+            For Each strfile As String In Directory.GetFiles(selected.Text)
+                Dim ext As String = getExtn(strfile)
+                Dim imageKey As String = IIf(getimg(ext) <> "", getimg(ext), "_blank.png")
 
-                Dim item As ListViewItem = ListView2.Items.Add(strfile.Replace(ast.Text, ""), asx)
+                Dim item As ListViewItem = ListView2.Items.Add(strfile.Replace(selected.Text, ""), imageKey)
                 item.Tag = strfile
-                item.SubItems.Add(a.ToUpper.ToString & " file")
+                item.SubItems.Add(ext.ToUpper & " file")
                 item.SubItems.Add(getHumanRead(FileLen(strfile)))
                 item.SubItems.Add(Directory.GetLastWriteTime(strfile))
                 item = Nothing
@@ -182,8 +181,8 @@ Public Class Form1
             Refresh()
             ' Column 4 holds DriveType.ToString from the drive list, hence the "CDRom" and
             ' "Removable" cases.
-            Dim ext As String = ast.SubItems(4).Text
-            Select Case ext
+            Dim driveType As String = selected.SubItems(4).Text
+            Select Case driveType
                 Case "CDRom"
                     ShowMsg("CD.DVD Viewer", "Please insert CD/DVD disc")
                 Case "Removable"
@@ -255,19 +254,19 @@ Public Class Form1
     Private Sub ListView2_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView2.MouseDoubleClick
         If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
 
-        Dim ast As ListViewItem = ListView2.SelectedItems(0)
+        Dim selected As ListViewItem = ListView2.SelectedItems(0)
         Try
             ' "Folder" in column 1 is the marker written when folders are listed; files carry
             ' "<EXT> file" there instead.
-            If ast.SubItems(1).Text = "Folder" Then
-                curDir = curDir & "\" & ast.Text
+            If selected.SubItems(1).Text = "Folder" Then
+                curDir = curDir & "\" & selected.Text
                 FileSystemWatcher1.Path = curDir
                 FileSystemWatcher1.BeginInit()
                 FileSystemWatcher1.EndInit()
                 LoadDir()
 
             Else
-                Open(RemoveSlashEx(curDir & "\" & ast.Text))
+                Open(RemoveSlashEx(curDir & "\" & selected.Text))
 
             End If
         Catch ex As Exception
@@ -310,11 +309,10 @@ Public Class Form1
                 Next
                 For Each strfile As String In Directory.GetFiles(curDir)
                     Dim ext As String = getExtn(strfile)
-                    Dim a As String = ext
-                    ext = IIf(getimg(ext) <> "", getimg(ext), "_blank.png")
-                    Dim item As ListViewItem = ListView2.Items.Add(RemoveSlashEx(strfile.Replace(curDir, "")), ext)
+                    Dim imageKey As String = IIf(getimg(ext) <> "", getimg(ext), "_blank.png")
+                    Dim item As ListViewItem = ListView2.Items.Add(RemoveSlashEx(strfile.Replace(curDir, "")), imageKey)
                     item.Tag = strfile
-                    item.SubItems.Add(a.ToUpper.ToString & " file")
+                    item.SubItems.Add(ext.ToUpper & " file")
                     item.SubItems.Add(getHumanRead(FileLen(strfile)))
                     item.SubItems.Add(Directory.GetLastWriteTime(strfile))
                     item = Nothing
