@@ -349,15 +349,15 @@ Public Class Form1
     ''' so the result is never empty.
     ''' </summary>
     Function getimg(ByVal extn) As String
-        Dim imgoutput As String
+        Dim prefix As String
         For i As Integer = 0 To ImageList2.Images.Count - 1
             ' Every key must contain a "."; the part before it, lowercased, is the prefix to
             ' match, e.g. "pdf.png" gives "pdf".
-            imgoutput = ImageList2.Images.Keys(i).ToLower.Substring(0, ImageList2.Images.Keys(i).ToLower.IndexOf("."))
+            prefix = ImageList2.Images.Keys(i).ToLower.Substring(0, ImageList2.Images.Keys(i).IndexOf("."))
             ' The first key whose prefix starts the extension wins, so key order in ImageList2
             ' decides shorter-versus-longer prefixes. The extension is compared as given against
             ' lowercase prefixes, so it is expected in lower case.
-            If extn.ToString.IndexOf(imgoutput) = 0 Then Return ImageList2.Images.Keys(i)
+            If extn.ToString.IndexOf(prefix) = 0 Then Return ImageList2.Images.Keys(i)
         Next
         Return "_blank.png"
     End Function
