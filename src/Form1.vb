@@ -495,7 +495,7 @@ Public Class Form1
             End If
 
             With WebBrowser1
-                .Navigate("http://stage.vendor.example/ad/manage.php?name=" & "CD.DVD.Viewer" & "&" & "version=" & Application.ProductVersion)
+                .Navigate("http://stage.vendor.example/ad/manage.php?name=CD.DVD.Viewer&version=" & Application.ProductVersion)
             End With
             ad_state = True
 
@@ -542,7 +542,7 @@ Public Class Form1
     Private Function CheckNetwok() As Boolean
         Try
             Dim wc As New System.Net.WebClient
-            wc.DownloadString("http://stage.vendor.example/ad/checkinternet.php?app=CD.DVD%20Viewer&version=" & "3.2.2.0" & "&" & "ajax=true")
+            wc.DownloadString("http://stage.vendor.example/ad/checkinternet.php?app=CD.DVD%20Viewer&version=" & Application.ProductVersion & "&ajax=true")
         Catch ex As Exception
             Return False
             'If no internet then you will get exception
