@@ -69,24 +69,24 @@ Friend Module drive_function
     ''' access time; returns Nothing when there are none.
     ''' </summary>
     Function ShowDriveFiles(ByVal drive As String) As ListViewItem()
-        Dim Create As New DirectoryInfo(drive)
-        Dim Folders As DirectoryInfo
+        Dim root As New DirectoryInfo(drive)
+        Dim folder As DirectoryInfo
         Dim loops As Integer
-        Dim item As ListViewItem()
-        item = Nothing
-        For Each Folders In Create.EnumerateDirectories
+        Dim items As ListViewItem()
+        items = Nothing
+        For Each folder In root.EnumerateDirectories
             loops += 1
-            Array.Resize(item, loops)
-            item(loops - 1) = New ListViewItem
-            With item(loops - 1)
+            Array.Resize(items, loops)
+            items(loops - 1) = New ListViewItem
+            With items(loops - 1)
                 .Text = ""
-                .SubItems.Add(Folders.Name)
+                .SubItems.Add(folder.Name)
                 .SubItems.Add(0)
                 .SubItems.Add("Folder")
-                .SubItems.Add(Folders.LastAccessTime.ToString)
+                .SubItems.Add(folder.LastAccessTime.ToString)
             End With
         Next
-        Return item
+        Return items
     End Function
 
     Sub ShowProperties(ByVal filename As String)
@@ -110,25 +110,25 @@ Friend Module drive_function
     ''' "html"; very short names throw.
     ''' </summary>
     Function getExtn(ByVal filename) As String
-        If StrReverse(StrReverse(filename).Substring(3, 1)) = "." Then
+        If StrReverse(filename).Substring(3, 1) = "." Then
             Return StrReverse(StrReverse(filename).Substring(0, 3))
-        ElseIf StrReverse(StrReverse(filename).Substring(4, 1)) = "." Then
+        ElseIf StrReverse(filename).Substring(4, 1) = "." Then
             Return StrReverse(StrReverse(filename).Substring(0, 4))
         Else : Return "Unknown"
         End If
     End Function
 
     Sub Open(ByVal filename As String)
-        Dim win As New SHELLEXECUTEINFO
+        Dim ShellInfo As New SHELLEXECUTEINFO
         If (File.Exists(filename) Xor Directory.Exists(filename)) Then
-            With win
-                .cbSize = Marshal.SizeOf(win)
+            With ShellInfo
+                .cbSize = Marshal.SizeOf(ShellInfo)
                 .lpVerb = "open"
                 .lpFile = filename
                 .hInstApp = 1
                 .nShow = SW_SHOW
             End With
-            If Not ShellExecuteEx(win) Then
+            If Not ShellExecuteEx(ShellInfo) Then
                 MessageBox.Show("File or folder not found", "Error")
             End If
         Else : MessageBox.Show("File or folder not found", "Error")
