@@ -3,12 +3,12 @@ Imports System.Net
 Imports CD.DVD_Viewer
 
 ''' <summary>
-''' One test for each job in JOBS.md, through Form1 as the program makes it.
+''' One test for each job of the program, through Form1 as the program makes it.
 ''' </summary>
 Public Class JobTests
 
     <Fact>
-    Sub Job01_TermsGate_AgreeingStoresYesAndStarts()
+    Sub TermsGate_AgreeingStoresYesAndStarts()
         Settings().User_accepts_terms = ""
         Settings().Save()
         WhenShown(Of Form2)(Sub(t) t.AgreeButton.PerformClick())
@@ -20,14 +20,14 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job01_TermsGate_DecliningEndsTheProgram()
+    Sub TermsGate_DecliningEndsTheProgram()
         Dim result As Tuple(Of Integer, String) = Child("decline")
         Assert.Equal(0, result.Item1)
         Assert.DoesNotContain("not ended", result.Item2)
     End Sub
 
     <Fact>
-    Sub Job02_StartUp_SetsAgentOpensWelcomeListsDrivesShowsStatus()
+    Sub StartUp_SetsAgentOpensWelcomeListsDrivesShowsStatus()
         Dim f As Form1 = Nothing
         Dim minute As Integer = DateTime.Now.Minute
         Dim out As String = Printed(Sub() f = Start(), "browser https://go.example/welcome")
@@ -47,7 +47,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job03_AdStrip_ShownAt626WhenVendorAnswersHiddenAt555WhenNot()
+    Sub AdStrip_ShownAt626WhenVendorAnswersHiddenAt555WhenNot()
         Using f As Form1 = Start()
             Assert.Equal(626, f.Height)
             Assert.True(f.WebBrowser1.Visible)
@@ -65,7 +65,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job04_DrivePicker_TogglesAndHidesOnceFocusLeaves()
+    Sub DrivePicker_TogglesAndHidesOnceFocusLeaves()
         Using f As Form1 = Start()
             Raise(f.Drive1.Controls.OfType(Of Button)().Single(), "OnMouseClick")
             Assert.True(f.ListView1.Visible)
@@ -81,7 +81,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job05_OpenDrive_ListsVisibleFoldersThenFiles()
+    Sub OpenDrive_ListsVisibleFoldersThenFiles()
         Using f As Form1 = Start()
             OpenDrive(f, NewDrive("e"))
             Assert.Equal({"sub", "a.txt"}, Names(f.ListView2))
@@ -97,7 +97,7 @@ Public Class JobTests
     <InlineData("CDRom", "Please insert CD/DVD disc")>
     <InlineData("Removable", "Please insert memory card or pen drive")>
     <InlineData("Fixed", "n05")>
-    Sub Job05_OpenDrive_NotReadyShowsMessageByTypeAndOkayHidesIt(ByVal type As String, ByVal message As String)
+    Sub OpenDrive_NotReadyShowsMessageByTypeAndOkayHidesIt(ByVal type As String, ByVal message As String)
         Using f As Form1 = Start()
             OpenDrive(f, "n05", type)
             Assert.True(f.Panel2.Visible)
@@ -109,7 +109,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job06_DoubleClick_EntersFolderAndOpensFile()
+    Sub DoubleClick_EntersFolderAndOpensFile()
         Using f As Form1 = Start()
             OpenDrive(f, NewDrive("f"))
             File.WriteAllText(Path.Combine(Root, "f", "sub", "b.txt"), "b")
@@ -120,7 +120,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job07_HomeBackRefresh()
+    Sub HomeBackRefresh()
         Using f As Form1 = Start()
             OpenDrive(f, NewDrive("g"))
             Directory.CreateDirectory(Path.Combine(Root, "g", "sub", "deep"))
@@ -144,7 +144,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job08_Properties_OfTheSelectedItemElseOfTheCurrentFolder()
+    Sub Properties_OfTheSelectedItemElseOfTheCurrentFolder()
         Using f As Form1 = Start()
             OpenDrive(f, NewDrive("h"))
             Pick(f, "a.txt")
@@ -155,7 +155,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job09_Open_TheSelectedItemElseTheCurrentFolderAndSaysWhenMissing()
+    Sub Open_TheSelectedItemElseTheCurrentFolderAndSaysWhenMissing()
         Using f As Form1 = Start()
             OpenDrive(f, NewDrive("i"))
             Pick(f, "a.txt")
@@ -169,7 +169,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job10_About_ShowsAssemblyInformationSlidesInLinksAndShowsTerms()
+    Sub About_ShowsAssemblyInformationSlidesInLinksAndShowsTerms()
         Using f As Form1 = Start()
             Dim seen As New List(Of String), out As String = Nothing, terms As Boolean
             WhenShown(Of AboutBox1)(Sub(a)
@@ -198,7 +198,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job11_More_ShowsTheMenuOneButtonLeftAndOneButtonBelow()
+    Sub More_ShowsTheMenuOneButtonLeftAndOneButtonBelow()
         Using f As Form1 = Start()
             f.Button2.PerformClick()
             Dim b As Button = f.Button2
@@ -210,7 +210,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job12_CheckForUpdates_FalseClearsExpiredFirstTrueNotifies()
+    Sub CheckForUpdates_FalseClearsExpiredFirstTrueNotifies()
         Using f As Form1 = Start()
             Settings().Expired = "true"
             Assert.Empty(Boxes(Sub() f.Button8.PerformClick()))
@@ -229,7 +229,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job12_CheckForUpdates_TrueOrNoReplyWhileExpiredEndsTheProgram()
+    Sub CheckForUpdates_TrueOrNoReplyWhileExpiredEndsTheProgram()
         For Each proxy As String In {Vendor("3.3.0.0"), "http://127.0.0.1:" & FreePort()}
             Dim result As Tuple(Of Integer, String) = Child("update", proxy)
             Assert.Equal(0, result.Item1)
@@ -239,7 +239,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job13_AutoRefresh_OnWatcherEventsAndErrors()
+    Sub AutoRefresh_OnWatcherEventsAndErrors()
         Using f As Form1 = Start()
             OpenDrive(f, NewDrive("m"))
             File.WriteAllText(Path.Combine(Root, "m", "new.txt"), "n")
@@ -259,7 +259,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job14_Helpers_DoWhatTheirCommentsSay()
+    Sub Helpers_DoWhatTheirCommentsSay()
         Assert.Equal("1.43 MB", getHumanRead(1500000))
         Assert.Equal("html", getExtn("page.html"))
         NewDrive("n")
